@@ -138,6 +138,13 @@ Partial Public Class frmEditor
     Public Shared Function SelectObject(hDc As IntPtr, hObject As IntPtr) As IntPtr
     End Function
 
+    Public Sub New()
+
+        ' This call is required by the designer.
+        InitializeComponent()
+
+    End Sub
+
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -1067,6 +1067,26 @@ Public Class frmAdministrator
 
     End Sub
 
+    Private Sub btnInsert_Click(sender As Object, e As EventArgs)
+
+        ' The same fields as Update are required; the id comes back from the database.
+        If Not txbWord.Text = "" And Not txbBrE.Text = "" And Not txbAmE.Text = "" Then
+            Dim oWord As New PTEWord
+            With oWord
+                .Word = txbWord.Text
+                .BrE = txbBrE.Text
+                .AmE = txbAmE.Text
+                .BrEChecked = chkBrE.Checked
+                .AmEChecked = chkAmE.Checked
+                .HideRhyme = chkHideRhyme.Checked
+            End With
+            txbWordId.Text = Word_Insert(oWord)
+        Else
+            MsgBox("Word and/or transcriptions not provided", MsgBoxStyle.YesNoCancel)
+        End If
+
+    End Sub
+
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
 
         If Not txbWordId.Text = "" Then
@@ -1222,6 +1242,19 @@ Public Class frmAdministrator
         If (Not txbColBefore.Text = "" Or Not txbColPrevious.Text = "" Or Not txbColFollowing.Text = "" Or Not txbColAfter.Text = "") And Not txbWordId.Text = "" And Not txbColBrE.Text = "" And Not txbColAmE.Text = "" Then
             Dim oCollocation As PTECollocation = Form2PTECollocation()
             Collocation_Update(oCollocation)
+        Else
+            MsgBox("WordId, Previous or after words and/or transcriptions not provided", MsgBoxStyle.YesNoCancel)
+        End If
+
+    End Sub
+
+    Private Sub btnColInsert_Click(sender As Object, e As EventArgs)
+
+        ' The same fields as Update are required; the collocation belongs to the loaded word.
+        If (Not txbColBefore.Text = "" Or Not txbColPrevious.Text = "" Or Not txbColFollowing.Text = "" Or Not txbColAfter.Text = "") And Not txbWordId.Text = "" And Not txbColBrE.Text = "" And Not txbColAmE.Text = "" Then
+            Dim oCollocation As PTECollocation = Form2PTECollocation()
+            Collocation_Insert(oCollocation)
+            CollocationList2Form()
         Else
             MsgBox("WordId, Previous or after words and/or transcriptions not provided", MsgBoxStyle.YesNoCancel)
         End If

@@ -1,0 +1,91 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs the tests' steps on one Windows Forms thread, where the main window is created and shown
+''' as My.Application creates it (the default instance of frmEditor), and answers message boxes.
+''' </summary>
+Public Module UI
+    Private m_Main As frmEditor
+    Private ReadOnly m_Lock As New Object
+
+    Public ReadOnly Property Main As frmEditor
+        Get
+            SyncLock m_Lock
+                If m_Main Is Nothing Then
+                    Dim ready As New ManualResetEvent(False)
+                    Dim t As New Thread(Sub()
+                                            m_Main = PhoTransEdit.My.MyProject.Forms.frmEditor
+                                            m_Main.Show()
+                                            ready.Set()
+                                            Application.Run()
+                                        End Sub)
+                    t.IsBackground = True
+                    t.SetApartmentState(ApartmentState.STA)
+                    t.Start()
+                    ready.WaitOne()
+                End If
+                Return m_Main
+            End SyncLock
+        End Get
+    End Property
+
+    ''' <summary>Runs a step on the window thread and lets the window handle what it posted.</summary>
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        Dim result As T = Main.Invoke(Function()
+                                          Dim r As T = f()
+                                          Application.DoEvents()
+                                          Return r
+                                      End Function)
+        Return result
+    End Function
+
+    Public Sub Run(a As Action)
+        Run(Function()
+                a()
+                Return True
+            End Function)
+    End Sub
+
+    ''' <summary>
+    ''' Runs a step on the window thread, answering each message box it shows with the given
+    ''' result, and returns the texts of those message boxes.
+    ''' </summary>
+    Public Function Answering(answer As DialogResult, a As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Run(Sub()
+                Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler tmr.Tick, Sub()
+                                         For Each f As Form In Application.OpenForms
+                                             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                                 Dim fld = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                 texts.Add(CStr(fld.GetValue(f)))
+                                                 f.DialogResult = answer
+                                                 Exit For
+                                             End If
+                                         Next
+                                     End Sub
+                tmr.Start()
+                Try
+                    a()
+                Finally
+                    tmr.Stop()
+                    tmr.Dispose()
+                End Try
+            End Sub)
+        Return texts
+    End Function
+
+    ''' <summary>Closes every document, saying No to any question about saving.</summary>
+    Public Sub CloseDocuments()
+        Answering(DialogResult.No, Sub()
+                                       For Each f In Main.MdiChildren
+                                           f.Close()
+                                       Next
+                                   End Sub)
+    End Sub
+
+    Public Function ActiveDocument() As frmDocument
+        Return Run(Function() CType(Main.ActiveMdiChild, frmDocument))
+    End Function
+End Module
