@@ -4,14 +4,21 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 
-packages=(mono-complete xvfb xauth fonts-dejavu-core)
+packages=(mono-complete xvfb xauth fonts-dejavu-core cups printer-driver-cups-pdf)
 missing=()
 for p in "${packages[@]}"; do dpkg -s "$p" >/dev/null 2>&1 || missing+=("$p"); done
+sudo=""; [ "$(id -u)" = 0 ] || sudo=sudo
 if [ ${#missing[@]} -gt 0 ]; then
-  sudo=""; [ "$(id -u)" = 0 ] || sudo=sudo
   $sudo apt-get update
   DEBIAN_FRONTEND=noninteractive $sudo apt-get install -y "${missing[@]}"
 fi
+
+# The stand-in printer: CUPS with a PDF queue (files land in ~/PDF), the default destination.
+lpstat -r | grep -q "is running" || { $sudo cupsd; for _ in 1 2 3 4 5; do lpstat -r | grep -q "is running" && break; sleep 1; done; }
+lpstat -p PDF >/dev/null 2>&1 || {
+  $sudo lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+  $sudo lpadmin -d PDF
+}
 
 # Mono's Windows Forms needs the X input method off to take key presses under Xvfb.
 export MONO_WINFORMS_XIM_STYLE=disabled

@@ -35,7 +35,7 @@ Partial Class frmDocument
         Me.txtText.MaxLength = 0
         Me.txtText.Multiline = True
         Me.txtText.Name = "txtText"
-        Me.txtText.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtText.ScrollBars = System.Windows.Forms.ScrollBars.Both
         Me.txtText.Size = New System.Drawing.Size(584, 361)
         Me.txtText.TabIndex = 0
         '
