@@ -448,6 +448,11 @@ Partial Public Class frmEditor
         frmExport.Show(Me)
     End Sub
 
+    Private Sub Text2PhoneticsMenuItem_Click(sender As Object, e As System.EventArgs) Handles Text2PhoneticsMenuItem.Click, Text2PhoneticsToolStripButton.Click
+        Dim frmText2IPA As New frmText2Phonetics
+        frmText2IPA.Show(Me)
+    End Sub
+
     Private Sub WordRhymesToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles WordRhymesToolStripMenuItem.Click, WordRhymesToolStripButton.Click
         ' Shown over the main window, not as a child: the tools paste into the active document.
         Dim frmRhyme As New frmRhymes
