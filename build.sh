@@ -15,16 +15,30 @@ fi
 
 # Mono's Windows Forms needs the X input method off to take key presses under Xvfb.
 export MONO_WINFORMS_XIM_STYLE=disabled
+# The SQL Server stand-in (stubs/SqlServer) for the Administration form, on 127.0.0.1:1433 until this
+# script ends. Arguments: its SQLite database (filled from the desktop database when new).
+standIn() {
+  dotnet build stubs/SqlServer -c Release
+  mono stubs/SqlServer/bin/Release/net48/SqlServerStandIn.exe 1433 "$1" src/bin/Release/net48/PhoTransEditDB.mdb &
+  standInPid=$!
+  trap 'kill $standInPid 2>/dev/null' EXIT
+  for _ in $(seq 50); do (echo >/dev/tcp/127.0.0.1/1433) 2>/dev/null && return; sleep 0.2; done
+  echo "The SQL Server stand-in did not start." >&2
+}
 onDisplay() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
 
 case "${1:-}" in
   test)
     dotnet build tests/PhoTransEdit.Tests -c Release
     out=tests/PhoTransEdit.Tests/bin/Release/net48
+    # A new server database for each run.
+    rm -f "$out/PhoTransEditServer.db"
+    standIn "$out/PhoTransEditServer.db"
     xvfb-run -a -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" "$out/PhoTransEdit.Tests.dll"
     ;;
   start)
     dotnet build src -c Release
+    standIn src/bin/Release/net48/PhoTransEditServer.db
     onDisplay mono src/bin/Release/net48/PhoTransEdit.exe
     ;;
   *)

@@ -8,7 +8,7 @@ Imports System.Data.OleDb
 Public Class frmAdministrator
 
     'Local variables
-    Private m_strConexion As String = "Data Source=tcp:s04.winhost.com;Initial Catalog=<database>;User ID=<db-user>;Password=<db-password>;Integrated Security=False;"
+    Private m_strConexion As String = My.Settings.ServerConnection
     ''' <summary>
     ''' Filled in Load, after Next passes position 24, and whenever the homograph filter changes.
     ''' </summary>
@@ -116,7 +116,7 @@ Public Class frmAdministrator
                 .Connection = Conexion
                 .ExecuteNonQuery()
                 ' Output parameter values can only be read after the command has run.
-                intResult = .Parameters("@WordId").Value
+                intResult = CLng(.Parameters("@WordId").Value)
                 .Dispose()
             End With
             Command = Nothing
@@ -527,7 +527,7 @@ Public Class frmAdministrator
 
                 .Connection = Conexion
                 .ExecuteNonQuery()
-                intResult = .Parameters("@CollocationId").Value
+                intResult = CLng(.Parameters("@CollocationId").Value)
                 .Dispose()
             End With
             Command = Nothing
@@ -694,9 +694,9 @@ Public Class frmAdministrator
 
     Public Function Collocation_GetFromId(ByVal Id As Long) As PTECollocation
 
-        ' This method builds its own connection string instead of using m_strConexion, so a change
-        ' to the field does not reach it.
-        Dim strConexion As String = "Data Source=tcp:s04.winhost.com;Initial Catalog=<database>;User ID=<db-user>;Password=<db-password>;Integrated Security=False;"
+        ' This method reads the connection setting itself instead of using m_strConexion, so a
+        ' change to the field alone does not reach it.
+        Dim strConexion As String = My.Settings.ServerConnection
 
         Dim oCollocation As New PTECollocation
 
@@ -1303,6 +1303,21 @@ Public Class frmAdministrator
         CollocationList2Form()
     End Sub
 
+    Private Sub btnCheckAll_Click(sender As Object, e As EventArgs) Handles btnCheckAll.Click
+        ' Marks every collocation of the loaded word as checked for both accents, one update per
+        ' row on its own connection, then reloads the grid.
+        Cursor = Cursors.WaitCursor
+        For Each oCollocation As PTECollocation In CollocationList_GetFromWordId(txbWordId.Text)
+            ' The list does not carry WordId, so it is set from the loaded word before the update.
+            oCollocation.WordId = txbWordId.Text
+            oCollocation.BrEChecked = True
+            oCollocation.AmEChecked = True
+            Collocation_Update(oCollocation)
+        Next
+        Cursor = Cursors.Default
+        CollocationList2Form()
+    End Sub
+
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
 
     End Sub
@@ -1333,7 +1348,7 @@ Public Class frmAdministrator
         WordList2Form()
     End Sub
 
-    Private Sub btnCopyFromMemo_Click(sender As Object, e As EventArgs)
+    Private Sub btnCopyFromMemo_Click(sender As Object, e As EventArgs) Handles btnCopyFromMemo.Click
         txbBrE.Text = txbFreezeBrE.Text
         txbAmE.Text = txbFreezeAmE.Text
     End Sub

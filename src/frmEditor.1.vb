@@ -4,6 +4,8 @@ Partial Public Class frmEditor
     Private Sub frmEditor_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' The tools reach the main window and its active document through this global.
         g_frmMainForm = Me
+        ' The Administration menu is hidden unless the ShowAdministration setting is on.
+        AdminToolStripMenuItem.Visible = My.Settings.ShowAdministration
     End Sub
 
 #Region "Documents"

@@ -107,6 +107,30 @@ Namespace My
                 Me("Pronunciation") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=PhoTransEdit;User ID=photransedit;Password=photransedit;Integrated Security=False;")> _
+        Public Property ServerConnection() As String
+            Get
+                Return CType(Me("ServerConnection"), String)
+            End Get
+            Set
+                Me("ServerConnection") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+        Public Property ShowAdministration() As Boolean
+            Get
+                Return CType(Me("ShowAdministration"), Boolean)
+            End Get
+            Set
+                Me("ShowAdministration") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,167 @@
+Imports System.Linq
+
+''' <summary>
+''' The Administration form against the SQL Server stand-in that build.sh starts on 127.0.0.1:1433
+''' with a new server database, filled with the desktop database's words.
+''' </summary>
+Public Class AdministratorTests
+
+    ''' <summary>Opens the form as Administration > Update database opens it.</summary>
+    Private Function Open() As frmAdministrator
+        Return UI.Run(Function()
+                          Dim f As New frmAdministrator
+                          f.Show(UI.Main)
+                          Return f
+                      End Function)
+    End Function
+
+    ''' <summary>Inserts a word with the form, then finds it, which loads it and its collocations.</summary>
+    Private Function InsertWord(f As frmAdministrator, strWord As String) As Long
+        Return UI.Run(Function()
+                          f.txbWord.Text = strWord
+                          f.txbBrE.Text = "wɜːd"
+                          f.txbAmE.Text = "wɝd"
+                          f.btnInsert.PerformClick()
+                          f.txbWordSearch.Text = strWord
+                          f.btnRefresh.PerformClick()
+                          Return CLng(f.txbWordId.Text)
+                      End Function)
+    End Function
+
+    Private Sub InsertCollocation(f As frmAdministrator, strPrevious As String, blnBrEChecked As Boolean)
+        UI.Run(Sub()
+                   f.btnCleanCollocationForm.PerformClick()
+                   f.txbColPrevious.Text = strPrevious
+                   f.btnCopy2Collocation.PerformClick()
+                   f.chkColBrE.Checked = blnBrEChecked
+                   f.btnColInsert.PerformClick()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateDatabase_InsertsFindsChangesAndDeletesAWord()
+        Dim f = Open()
+        Try
+            ' Load found the first word to check.
+            Assert.NotEqual("", UI.Run(Function() f.txbWordId.Text))
+            Dim lngId = InsertWord(f, "testword")
+            Assert.Equal("testword", UI.Run(Function() f.lblCollocationWord.Text))
+            UI.Run(Sub()
+                       f.btnCopyWord.PerformClick()
+                       f.txbBrE.Text = ""
+                       f.btnCopyFromMemo.PerformClick()
+                       f.txbAmE.Text = "wɚd"
+                       f.chkBrE.Checked = True
+                       f.btnUpdate.PerformClick()
+                   End Sub)
+            Dim oWord = UI.Run(Function() f.Word_GetFromId(lngId))
+            Assert.Equal({"testword", "wɜːd", "wɚd"}, {oWord.Word, oWord.BrE, oWord.AmE})
+            Assert.True(oWord.BrEChecked)
+            Assert.False(oWord.AmEChecked)
+
+            UI.Run(Sub() f.btnDelete.PerformClick())
+            Assert.Equal(0L, UI.Run(Function() f.Word_GetFromId(lngId).Id))
+        Finally
+            UI.Run(Sub() f.Close())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Collocation_IsInsertedChangedAndDeleted()
+        Dim f = Open()
+        Try
+            InsertWord(f, "colword")
+            InsertCollocation(f, "the", False)
+            ' The reloaded grid selects the new row, which fills the collocation fields.
+            Dim lngId = UI.Run(Function() CLng(f.txbCollocationId.Text))
+            Assert.Equal("the", UI.Run(Function() f.txbColPrevious.Text))
+            UI.Run(Sub()
+                       f.txbColFollowing.Text = "is"
+                       f.btnColUpdate.PerformClick()
+                   End Sub)
+            Assert.Equal("is", UI.Run(Function() f.Collocation_GetFromId(lngId).FollowingWord))
+
+            UI.Run(Sub() f.btnColDelete.PerformClick())
+            Assert.Equal(0, UI.Run(Function() f.DataGridView1.RowCount))
+            Assert.Equal(0L, UI.Run(Function() f.Collocation_GetFromId(lngId).Id))
+        Finally
+            UI.Run(Sub() f.Close())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VerbAndThirdPerson_AddCheckedRows_DeleteAllKeepsChecked_CheckAllChecksAll()
+        Dim f = Open()
+        Try
+            Dim lngId = InsertWord(f, "verbword")
+            UI.Run(Sub()
+                       f.btnCopy2Collocation.PerformClick()
+                       f.btnColVerb.PerformClick()
+                       f.btnCol3rdPerson.PerformClick()
+                       f.btnColRefresh.PerformClick()
+                   End Sub)
+            Assert.Equal(41, UI.Run(Function() f.DataGridView1.RowCount))
+
+            ' A row checked for BrE only is kept; a row checked for neither is deleted.
+            InsertCollocation(f, "half", True)
+            InsertCollocation(f, "none", False)
+            Assert.Equal({"Are you sure you want to delete all collocations?"}, UI.Answering(DialogResult.Yes, Sub() f.btnDeleteAll.PerformClick()))
+            Dim lstPrevious = UI.Run(Function() f.CollocationList_GetFromWordId(lngId)).Select(Function(c) c.PreviousWord).ToList()
+            Assert.Equal(42, lstPrevious.Count)
+            Assert.Contains("half", lstPrevious)
+
+            InsertCollocation(f, "none", False)
+            UI.Run(Sub() f.btnCheckAll.PerformClick())
+            Dim lstCollocations = UI.Run(Function() f.CollocationList_GetFromWordId(lngId))
+            Assert.Equal(43, lstCollocations.Count)
+            Assert.All(lstCollocations, Sub(c) Assert.True(c.BrEChecked And c.AmEChecked))
+            Assert.Equal(43, UI.Run(Function() f.DataGridView1.RowCount))
+        Finally
+            UI.Run(Sub() f.Close())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NextPreviousAndHomographFilter_WalkTheWordsToCheck()
+        Dim f = Open()
+        Try
+            Dim lstWords = UI.Run(Function() f.Ranking_GetWordsToCheck(False))
+            Assert.Equal(lstWords(0), UI.Run(Function() f.txbWordSearch.Text))
+            UI.Run(Sub() f.btnNext.PerformClick())
+            Assert.Equal(lstWords(1), UI.Run(Function() f.txbWordSearch.Text))
+            ' Previous stops at the first word.
+            UI.Run(Sub()
+                       f.btnPrevious.PerformClick()
+                       f.btnPrevious.PerformClick()
+                   End Sub)
+            Assert.Equal(lstWords(0), UI.Run(Function() f.txbWordSearch.Text))
+
+            ' The filter loads a word in two rows and marks it as a homograph.
+            UI.Run(Sub() f.chkHomograph.Checked = True)
+            Assert.True(UI.Run(Function() f.lblHomograph.Visible))
+            Assert.True(UI.Run(Function() f.lbxWords.Items.Count) >= 2)
+        Finally
+            UI.Run(Sub() f.Close())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EmptyFields_AreRefused()
+        Dim f = Open()
+        Try
+            Dim lstTexts = UI.Answering(DialogResult.Cancel, Sub()
+                                                                 f.txbWord.Text = ""
+                                                                 f.btnInsert.PerformClick()
+                                                                 f.btnCleanCollocationForm.PerformClick()
+                                                                 f.btnColInsert.PerformClick()
+                                                                 f.btnColDelete.PerformClick()
+                                                             End Sub)
+            Assert.Equal({"Word and/or transcriptions not provided",
+                          "WordId, Previous or after words and/or transcriptions not provided",
+                          "Collocation Id not provided"}, lstTexts)
+        Finally
+            UI.Run(Sub() f.Close())
+        End Try
+    End Sub
+
+End Class
