@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Threading
 
+' All tests share the one main window, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs the tests' steps on one Windows Forms thread, where the main window is created and shown
 ''' as My.Application creates it (the default instance of frmEditor), and answers message boxes.
