@@ -21,7 +21,7 @@ standIn() {
   dotnet build stubs/SqlServer -c Release
   mono stubs/SqlServer/bin/Release/net48/SqlServerStandIn.exe 1433 "$1" src/bin/Release/net48/PhoTransEditDB.mdb &
   standInPid=$!
-  trap 'kill $standInPid 2>/dev/null' EXIT
+  trap 'kill $standInPid 2>/dev/null || true' EXIT
   for _ in $(seq 50); do (echo >/dev/tcp/127.0.0.1/1433) 2>/dev/null && return; sleep 0.2; done
   echo "The SQL Server stand-in did not start." >&2
 }

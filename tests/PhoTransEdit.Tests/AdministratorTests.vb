@@ -6,14 +6,19 @@ Imports System.Linq
 ''' </summary>
 Public Class AdministratorTests
 
-    ''' <summary>Opens the form as Administration > Update database opens it.</summary>
-    Private Function Open() As frmAdministrator
-        Return UI.Run(Function()
-                          Dim f As New frmAdministrator
-                          f.Show(UI.Main)
-                          Return f
-                      End Function)
-    End Function
+    ''' <summary>Opens the form as Administration > Update database opens it, runs the steps, closes it.</summary>
+    Private Sub WithForm(a As Action(Of frmAdministrator))
+        Dim f = UI.Run(Function()
+                           Dim frm As New frmAdministrator
+                           frm.Show(UI.Main)
+                           Return frm
+                       End Function)
+        Try
+            a(f)
+        Finally
+            UI.Run(Sub() f.Close())
+        End Try
+    End Sub
 
     ''' <summary>Inserts a word with the form, then finds it, which loads it and its collocations.</summary>
     Private Function InsertWord(f As frmAdministrator, strWord As String) As Long
@@ -40,8 +45,7 @@ Public Class AdministratorTests
 
     <Fact>
     Public Sub UpdateDatabase_InsertsFindsChangesAndDeletesAWord()
-        Dim f = Open()
-        Try
+        WithForm(Sub(f)
             ' Load found the first word to check.
             Assert.NotEqual("", UI.Run(Function() f.txbWordId.Text))
             Dim lngId = InsertWord(f, "testword")
@@ -61,15 +65,12 @@ Public Class AdministratorTests
 
             UI.Run(Sub() f.btnDelete.PerformClick())
             Assert.Equal(0L, UI.Run(Function() f.Word_GetFromId(lngId).Id))
-        Finally
-            UI.Run(Sub() f.Close())
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub Collocation_IsInsertedChangedAndDeleted()
-        Dim f = Open()
-        Try
+        WithForm(Sub(f)
             InsertWord(f, "colword")
             InsertCollocation(f, "the", False)
             ' The reloaded grid selects the new row, which fills the collocation fields.
@@ -84,15 +85,12 @@ Public Class AdministratorTests
             UI.Run(Sub() f.btnColDelete.PerformClick())
             Assert.Equal(0, UI.Run(Function() f.DataGridView1.RowCount))
             Assert.Equal(0L, UI.Run(Function() f.Collocation_GetFromId(lngId).Id))
-        Finally
-            UI.Run(Sub() f.Close())
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub VerbAndThirdPerson_AddCheckedRows_DeleteAllKeepsChecked_CheckAllChecksAll()
-        Dim f = Open()
-        Try
+        WithForm(Sub(f)
             Dim lngId = InsertWord(f, "verbword")
             UI.Run(Sub()
                        f.btnCopy2Collocation.PerformClick()
@@ -116,15 +114,12 @@ Public Class AdministratorTests
             Assert.Equal(43, lstCollocations.Count)
             Assert.All(lstCollocations, Sub(c) Assert.True(c.BrEChecked And c.AmEChecked))
             Assert.Equal(43, UI.Run(Function() f.DataGridView1.RowCount))
-        Finally
-            UI.Run(Sub() f.Close())
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub NextPreviousAndHomographFilter_WalkTheWordsToCheck()
-        Dim f = Open()
-        Try
+        WithForm(Sub(f)
             Dim lstWords = UI.Run(Function() f.Ranking_GetWordsToCheck(False))
             Assert.Equal(lstWords(0), UI.Run(Function() f.txbWordSearch.Text))
             UI.Run(Sub() f.btnNext.PerformClick())
@@ -140,15 +135,12 @@ Public Class AdministratorTests
             UI.Run(Sub() f.chkHomograph.Checked = True)
             Assert.True(UI.Run(Function() f.lblHomograph.Visible))
             Assert.True(UI.Run(Function() f.lbxWords.Items.Count) >= 2)
-        Finally
-            UI.Run(Sub() f.Close())
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub EmptyFields_AreRefused()
-        Dim f = Open()
-        Try
+        WithForm(Sub(f)
             Dim lstTexts = UI.Answering(DialogResult.Cancel, Sub()
                                                                  f.txbWord.Text = ""
                                                                  f.btnInsert.PerformClick()
@@ -159,9 +151,7 @@ Public Class AdministratorTests
             Assert.Equal({"Word and/or transcriptions not provided",
                           "WordId, Previous or after words and/or transcriptions not provided",
                           "Collocation Id not provided"}, lstTexts)
-        Finally
-            UI.Run(Sub() f.Close())
-        End Try
+        End Sub)
     End Sub
 
 End Class
