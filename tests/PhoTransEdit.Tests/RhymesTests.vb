@@ -19,7 +19,9 @@ Public Class RhymesTests
                       End Function)
     End Function
 
-    ' copycat is hidden from rhymes; it would otherwise be listed for cat in every type.
+    ' copycat is hidden from rhymes; it would otherwise be listed for cat in every type. In GA, car
+    ' does not rhyme with spa, and bath and half have cat's vowel. go ends in its vowel, so its
+    ' assonances must too; ago begins with a vowel, so alliteration builds no query.
     <Theory>
     <InlineData("rdbBrE", "rdbIdenticalRhyme", "cat", "bobcat tomcat wildcat")>
     <InlineData("rdbAmE", "rdbIdenticalRhyme", "cat", "bobcat tomcat wildcat")>
