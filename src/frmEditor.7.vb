@@ -56,7 +56,7 @@ Partial Public Class frmEditor
         VB2Unicode = Replace(VB2Unicode, Chr(34) & "|" & Chr(34), "|")
 
         'convertir simbolos fonéticos...
-        VB2Unicode = Replace(VB2Unicode, "ChrW(592)", "ɐ")
+        VB2Unicode = Replace(VB2Unicode, "ChrW(593)", "ɑ")
         ' Each pattern includes the closing parenthesis, so ChrW(60) can never match inside
         ' ChrW(601), and these lines can run in any order. Replace compares case-sensitively by
         ' default, so chrw(592) or CHRW(592) stays as typed. A code not in this list also stays as

@@ -25,7 +25,7 @@ Partial Public Class frmEditor
         ' ChrW(865), then a bare "<".
         Str = Replace(Str, "G\_<", ChrW(667))
         Str = Replace(Str, "G\_<", ChrW(644))
-        Str = Replace(Str, "J\_<", ChrW(667))
+        Str = Replace(Str, "J\_<", ChrW(644))
         ' Two-mark contours run before the single marks. "_L_H" becomes ChrW(780). Left to the
         ' single rules, it would give ChrW(768) & ChrW(769).
         Str = Replace(Str, "_L_H", ChrW(780))
