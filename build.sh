@@ -4,7 +4,8 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 
-packages=(mono-complete xvfb xauth fonts-dejavu-core cups printer-driver-cups-pdf sqlite3 libsqlite3-0)
+packages=(mono-complete xvfb xauth fonts-dejavu-core cups printer-driver-cups-pdf sqlite3 libsqlite3-0
+          gcc libc6-dev libfontconfig-dev libgdiplus)
 missing=()
 for p in "${packages[@]}"; do dpkg -s "$p" >/dev/null 2>&1 || missing+=("$p"); done
 sudo=""; [ "$(id -u)" = 0 ] || sudo=sudo
