@@ -11,6 +11,7 @@ Imports System.Threading
 Public Module UI
     Private m_Main As frmEditor
     Private ReadOnly m_Lock As New Object
+    Private m_Error As Exception
 
     Public ReadOnly Property Main As frmEditor
         Get
@@ -18,6 +19,9 @@ Public Module UI
                 If m_Main Is Nothing Then
                     Dim ready As New ManualResetEvent(False)
                     Dim t As New Thread(Sub()
+                                            ' An exception in an event of the window thread fails the step that caused it.
+                                            Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                                            AddHandler Application.ThreadException, Sub(s, e) m_Error = e.Exception
                                             m_Main = PhoTransEdit.My.MyProject.Forms.frmEditor
                                             m_Main.Show()
                                             ready.Set()
@@ -40,6 +44,11 @@ Public Module UI
                                           Application.DoEvents()
                                           Return r
                                       End Function)
+        If m_Error IsNot Nothing Then
+            Dim ex = m_Error
+            m_Error = Nothing
+            Throw New Exception("On the window thread: " & ex.Message, ex)
+        End If
         Return result
     End Function
 
