@@ -139,6 +139,21 @@ Public Class AdministratorTests
     End Sub
 
     <Fact>
+    Public Sub LoadDatabase_CopiesTheDesktopWordsIntoTheServer()
+        WithForm(Sub(f)
+            Dim intBefore = UI.Run(Function() f.WordList_GetFromText("").Count)
+            ' The button is hidden and disabled in the designer: a one-off tool for the administrator.
+            UI.Run(Sub()
+                       f.Button1.Visible = True
+                       f.Button1.Enabled = True
+                       f.Button1.PerformClick()
+                   End Sub)
+            Assert.Equal(intBefore + 40, UI.Run(Function() f.WordList_GetFromText("").Count))
+            Assert.Equal("40 - wildcat", UI.Run(Function() f.lblMessage.Text))
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EmptyFields_AreRefused()
         WithForm(Sub(f)
             Dim lstTexts = UI.Answering(DialogResult.Cancel, Sub()

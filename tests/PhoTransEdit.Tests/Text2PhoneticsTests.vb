@@ -1,0 +1,30 @@
+Public Class Text2PhoneticsTests
+
+    <Fact>
+    Public Sub Transcribe_WritesKnownWordsInTheAccentAndKeepsTheRest()
+        UI.CloseDocuments()
+        UI.Run(Sub() UI.Main.Document_New())
+        Dim doc = UI.ActiveDocument()
+        Dim frm = UI.Run(Function()
+                             UI.Main.Text2PhoneticsToolStripButton.PerformClick()
+                             Return UI.Main.OwnedForms.OfType(Of frmText2Phonetics)().Last()
+                         End Function)
+        Try
+            UI.Run(Sub()
+                       frm.txtText.Text = "Cat, Water" & vbCrLf & "zebra."
+                       frm.rdbBrE.Checked = True
+                       frm.btnTranscribe.PerformClick()
+                       doc.txtText.AppendText(" ")
+                       frm.rdbAmE.Checked = True
+                       frm.btnTranscribe.PerformClick()
+                       ' An empty box writes nothing.
+                       frm.txtText.Text = " "
+                       frm.btnTranscribe.PerformClick()
+                   End Sub)
+            Assert.Equal("/kæt, ˈwɔːtə" & vbCrLf & "zebra./ /kæt, ˈwɑːtər" & vbCrLf & "zebra./", UI.Run(Function() doc.txtText.Text))
+        Finally
+            UI.Run(Sub() frm.Close())
+        End Try
+    End Sub
+
+End Class
