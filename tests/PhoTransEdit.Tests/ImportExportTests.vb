@@ -2,12 +2,6 @@ Imports System.Linq
 
 Public Class ImportExportTests
 
-    ''' <summary>Clicks a Tools menu item and returns the frmImportExport it opened.</summary>
-    Private Shared Function OpenTool(item As ToolStripMenuItem) As frmImportExport
-        UI.Run(Sub() item.PerformClick())
-        Return UI.Run(Function() UI.Main.OwnedForms.OfType(Of frmImportExport)().Last())
-    End Function
-
     Private Shared Function Box(frm As frmImportExport, tab As Integer) As TextBox
         Return {frm.tbxXSAMPA, frm.tbxHTMLDecimal, frm.tbxHTMLhexadecimal, frm.tbxBraille, frm.tbxVB}(tab)
     End Function
@@ -25,14 +19,14 @@ Public Class ImportExportTests
                    UI.Main.Document_New()
                    UI.ActiveDocument().txtText.Text = ipa
                End Sub)
-        Dim frmExport = OpenTool(UI.Main.ExportTranscriptionToolStripMenuItem)
+        Dim frmExport = UI.OpenTool(Of frmImportExport)(UI.Main.ExportTranscriptionToolStripMenuItem)
         Dim strCode = UI.Run(Function() Box(frmExport, tab).Text)
         Assert.Equal("Export transcription", UI.Run(Function() frmExport.Text))
         Assert.False(UI.Run(Function() frmExport.btnImportExport.Visible))
         Assert.NotEqual(ipa, strCode)
         UI.Run(Sub() frmExport.Close())
 
-        Dim frmImport = OpenTool(UI.Main.ImportTranscriptionToolStripMenuItem)
+        Dim frmImport = UI.OpenTool(Of frmImportExport)(UI.Main.ImportTranscriptionToolStripMenuItem)
         Assert.Equal("Import transcription", UI.Run(Function() frmImport.Text))
         Assert.True(UI.Run(Function() frmImport.btnImportExport.Visible))
         Assert.Equal("", UI.Run(Function() Box(frmImport, tab).Text))
@@ -54,7 +48,7 @@ Public Class ImportExportTests
                    UI.Main.Document_New()
                    UI.ActiveDocument().txtText.Text = "ʃɪp"
                End Sub)
-        Dim frm = OpenTool(UI.Main.ExportTranscriptionToolStripMenuItem)
+        Dim frm = UI.OpenTool(Of frmImportExport)(UI.Main.ExportTranscriptionToolStripMenuItem)
 
         UI.Run(Sub() frm.chkHTML.Checked = True)
         Dim strPage = UI.Run(Function() frm.tbxHTMLhexadecimal.Text)
@@ -79,7 +73,7 @@ Public Class ImportExportTests
 
     <Fact>
     Public Sub BrailleFontList_HoldsOnlyFontsWithBrailleCells()
-        Dim frm = OpenTool(UI.Main.ImportTranscriptionToolStripMenuItem)
+        Dim frm = UI.OpenTool(Of frmImportExport)(UI.Main.ImportTranscriptionToolStripMenuItem)
         Dim fonts = UI.Run(Function() frm.cmbBrailleFont.Items.Cast(Of String)().ToList())
         Dim allFonts = UI.Run(Function() frm.cmbFont.Items.Cast(Of String)().ToList())
         UI.Run(Sub() frm.Close())

@@ -4,10 +4,7 @@ Public Class RhymesTests
 
     ''' <summary>Opens Word Rhymes as Tools > Word Rhymes does.</summary>
     Private Function Open() As frmRhymes
-        Return UI.Run(Function()
-                          UI.Main.WordRhymesToolStripMenuItem.PerformClick()
-                          Return UI.Main.OwnedForms.OfType(Of frmRhymes)().Last()
-                      End Function)
+        Return UI.OpenTool(Of frmRhymes)(UI.Main.WordRhymesToolStripMenuItem)
     End Function
 
     ''' <summary>Types the word, clicks Get Rhymes and returns the listed words.</summary>

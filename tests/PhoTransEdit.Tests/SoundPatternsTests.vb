@@ -4,10 +4,7 @@ Public Class SoundPatternsTests
 
     ''' <summary>Opens Sound Patterns as Tools > Sound Patterns does.</summary>
     Private Function Open() As frmSoundPatterns
-        Return UI.Run(Function()
-                          UI.Main.SoundPatternsToolStripMenuItem.PerformClick()
-                          Return UI.Main.OwnedForms.OfType(Of frmSoundPatterns)().Last()
-                      End Function)
+        Return UI.OpenTool(Of frmSoundPatterns)(UI.Main.SoundPatternsToolStripMenuItem)
     End Function
 
     ''' <summary>Types the pattern, clicks the button and returns the listed words.</summary>

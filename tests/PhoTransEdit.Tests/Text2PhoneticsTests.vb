@@ -5,10 +5,7 @@ Public Class Text2PhoneticsTests
         UI.CloseDocuments()
         UI.Run(Sub() UI.Main.Document_New())
         Dim doc = UI.ActiveDocument()
-        Dim frm = UI.Run(Function()
-                             UI.Main.Text2PhoneticsToolStripButton.PerformClick()
-                             Return UI.Main.OwnedForms.OfType(Of frmText2Phonetics)().Last()
-                         End Function)
+        Dim frm = UI.OpenTool(Of frmText2Phonetics)(UI.Main.Text2PhoneticsToolStripButton)
         Try
             UI.Run(Sub()
                        frm.txtText.Text = "Cat, Water" & vbCrLf & "zebra."

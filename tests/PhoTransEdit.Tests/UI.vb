@@ -97,6 +97,14 @@ Public Module UI
                                    End Sub)
     End Sub
 
+    ''' <summary>Clicks a menu item or toolbar button of the main window and returns the tool it opened.</summary>
+    Public Function OpenTool(Of TForm As Form)(ByVal item As ToolStripItem) As TForm
+        Return Run(Function()
+                       item.PerformClick()
+                       Return Main.OwnedForms.OfType(Of TForm)().Last()
+                   End Function)
+    End Function
+
     Public Function ActiveDocument() As frmDocument
         Return Run(Function() CType(Main.ActiveMdiChild, frmDocument))
     End Function
