@@ -233,6 +233,8 @@ Partial Public Class frmEditor
 
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog(Me) = DialogResult.OK Then
+            ' Mono's print and preview dialogs each leave their own controller on the document.
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub
@@ -241,6 +243,7 @@ Partial Public Class frmEditor
         If ActiveDocument() Is Nothing Then Exit Sub
 
         PrintPreviewDialog1.Document = PrintDocument1
+        PrintDocument1.PrintController = New System.Drawing.Printing.PreviewPrintController
         PrintPreviewDialog1.ShowDialog(Me)
     End Sub
 

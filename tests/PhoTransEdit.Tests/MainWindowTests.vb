@@ -119,17 +119,62 @@ Public Class MainWindowTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Clicks File > Print or Print Preview; presses OK on the print dialog, or closes the preview
+    ''' once it shows its pages. Returns the number of pages the preview showed (-1 for Print) and
+    ''' the number of jobs the printer received.
+    ''' </summary>
+    Private Shared Function PrintCommand(item As ToolStripItem) As Tuple(Of Integer, Integer)
+        Dim intJobs = PrintJobs()
+        Dim intPages = -1
+        UI.Run(Sub()
+                   Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
+                   Dim intTicks = 0
+                   AddHandler tmr.Tick, Sub()
+                                            Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                            If dlg Is Nothing Then Exit Sub
+                                            Dim preview = TryCast(dlg, PrintPreviewDialog)
+                                            If preview Is Nothing Then
+                                                dlg.AcceptButton.PerformClick()
+                                                Exit Sub
+                                            End If
+                                            Dim pages = CType(GetType(PrintPreviewControl).GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(preview.PrintPreviewControl), Array)
+                                            intTicks += 1
+                                            If pages IsNot Nothing OrElse intTicks > 30 Then
+                                                intPages = If(pages Is Nothing, 0, pages.Length)
+                                                dlg.Close()
+                                            End If
+                                        End Sub
+                   tmr.Start()
+                   Try
+                       item.PerformClick()
+                   Finally
+                       tmr.Stop()
+                       tmr.Dispose()
+                   End Try
+               End Sub)
+        Return Tuple.Create(intPages, PrintJobs() - intJobs)
+    End Function
+
+    ''' <summary>The jobs the CUPS queue PDF has had, done or not.</summary>
+    Private Shared Function PrintJobs() As Integer
+        Dim p = Process.Start(New ProcessStartInfo("lpstat", "-W all -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim strOut = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return strOut.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+    End Function
+
     <Fact>
-    Public Sub PrintPreview_LongText_GivesMoreThanOnePage()
+    Public Sub PrintAndPreview_InAnyOrder_PrintOneJobAndShowAllPages()
         UI.CloseDocuments()
         NewDocument(String.Join(vbCrLf, Enumerable.Repeat("ðə ˈkwɪk ˈbraʊn ˈfɒks ˈʤʌmps ˈəʊvə ðə ˈleɪzi dɒɡ", 150)))
 
-        Dim intPages = UI.Run(Function()
-                                  UI.Main.PrintDocument1.PrintController = New System.Drawing.Printing.PreviewPrintController
-                                  UI.Main.PrintDocument1.Print()
-                                  Return CType(UI.Main.PrintDocument1.PrintController, System.Drawing.Printing.PreviewPrintController).GetPreviewPageInfo().Length
-                              End Function)
-        Assert.True(intPages > 1, intPages & " page(s)")
+        For i = 1 To 2
+            Assert.Equal(Tuple.Create(-1, 1), PrintCommand(UI.Main.PrintToolStripMenuItem))
+            Dim preview = PrintCommand(UI.Main.PrintPreviewToolStripMenuItem)
+            Assert.True(preview.Item1 > 1, preview.Item1 & " page(s)")
+            Assert.Equal(0, preview.Item2)
+        Next
     End Sub
 
     <Fact>
