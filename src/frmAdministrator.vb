@@ -1046,12 +1046,9 @@ Public Class frmAdministrator
 
     Private Sub txbWordId_TextChanged(sender As Object, e As EventArgs) Handles txbWordId.TextChanged
 
-        ' Only an empty id is handled here, and it disables Update and Delete; this handler never
-        ' enables them.
-        If txbWordId.Text = "" Then
-            btnUpdate.Enabled = False
-            btnDelete.Enabled = False
-        End If
+        ' Update and Delete are enabled while a word id is loaded, and disabled when it empties.
+        btnUpdate.Enabled = txbWordId.Text <> ""
+        btnDelete.Enabled = txbWordId.Text <> ""
 
     End Sub
 

@@ -43,11 +43,29 @@ Public Class AdministratorTests
                End Sub)
     End Sub
 
+    ''' <summary>Counts the pixels that the grid draws, in the first row's cell holding the value, in another colour than the cell's background.</summary>
+    Private Function TextPixels(grid As DataGridView, value As String) As Integer
+        Dim cell = grid.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) value.Equals(c.Value))
+        Dim rect = grid.GetCellDisplayRectangle(cell.ColumnIndex, 0, False)
+        Dim intCount = 0
+        Using bmp As New System.Drawing.Bitmap(grid.Width, grid.Height)
+            grid.DrawToBitmap(bmp, New System.Drawing.Rectangle(0, 0, grid.Width, grid.Height))
+            For x = rect.Left + 1 To rect.Right - 2
+                For y = rect.Top + 1 To rect.Bottom - 2
+                    If bmp.GetPixel(x, y) <> bmp.GetPixel(rect.Left + 1, rect.Top + 1) Then intCount += 1
+                Next
+            Next
+        End Using
+        Return intCount
+    End Function
+
     <Fact>
     Public Sub UpdateDatabase_InsertsFindsChangesAndDeletesAWord()
         WithForm(Sub(f)
             ' Load found the first word to check.
             Assert.NotEqual("", UI.Run(Function() f.txbWordId.Text))
+            ' Clear form empties the id; the inserted word, once loaded, can be updated and deleted.
+            UI.Run(Sub() f.btnCleanForm.PerformClick())
             Dim lngId = InsertWord(f, "testword")
             Assert.Equal("testword", UI.Run(Function() f.lblCollocationWord.Text))
             UI.Run(Sub()
@@ -76,6 +94,8 @@ Public Class AdministratorTests
             ' The reloaded grid selects the new row, which fills the collocation fields.
             Dim lngId = UI.Run(Function() CLng(f.txbCollocationId.Text))
             Assert.Equal("the", UI.Run(Function() f.txbColPrevious.Text))
+            ' The grid draws the cell's text (Mono draws none where the font does not fit the row).
+            Assert.True(UI.Run(Function() TextPixels(f.DataGridView1, "the")) > 0)
             UI.Run(Sub()
                        f.txbColFollowing.Text = "is"
                        f.btnColUpdate.PerformClick()
