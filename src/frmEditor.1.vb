@@ -436,11 +436,11 @@ Partial Public Class frmEditor
         Dim frmExport As frmImportExport
         Dim strText As String
 
-        If Me.ActiveMdiChild Is Nothing Then
+        If ActiveDocument() Is Nothing Then
             MsgBox("There is no document opened to export.", MsgBoxStyle.Information)
             Exit Sub
         End If
-        strText = CType(Me.ActiveMdiChild, frmDocument).txtText.Text
+        strText = ActiveDocument().txtText.Text
 
         frmExport = New frmImportExport
         frmExport.Text = "Export transcription"

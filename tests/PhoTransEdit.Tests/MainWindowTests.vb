@@ -121,38 +121,25 @@ Public Class MainWindowTests
 
     ''' <summary>
     ''' Clicks File > Print or Print Preview; presses OK on the print dialog, or closes the preview
-    ''' once it shows its pages. Returns the number of pages the preview showed (-1 for Print) and
+    ''' once it shows. Returns the number of pages the preview showed (-1 for Print) and
     ''' the number of jobs the printer received.
     ''' </summary>
     Private Shared Function PrintCommand(item As ToolStripItem) As Tuple(Of Integer, Integer)
         Dim intJobs = PrintJobs()
         Dim intPages = -1
-        UI.Run(Sub()
-                   Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
-                   Dim intTicks = 0
-                   AddHandler tmr.Tick, Sub()
-                                            Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                            If dlg Is Nothing Then Exit Sub
-                                            Dim preview = TryCast(dlg, PrintPreviewDialog)
-                                            If preview Is Nothing Then
-                                                dlg.AcceptButton.PerformClick()
-                                                Exit Sub
-                                            End If
-                                            Dim pages = CType(GetType(PrintPreviewControl).GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(preview.PrintPreviewControl), Array)
-                                            intTicks += 1
-                                            If pages IsNot Nothing OrElse intTicks > 30 Then
-                                                intPages = If(pages Is Nothing, 0, pages.Length)
-                                                dlg.Close()
-                                            End If
-                                        End Sub
-                   tmr.Start()
-                   Try
-                       item.PerformClick()
-                   Finally
-                       tmr.Stop()
-                       tmr.Dispose()
-                   End Try
-               End Sub)
+        UI.RunTicking(Sub() item.PerformClick(),
+                      Sub()
+                          Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                          If dlg Is Nothing Then Exit Sub
+                          Dim preview = TryCast(dlg, PrintPreviewDialog)
+                          If preview Is Nothing Then
+                              dlg.AcceptButton.PerformClick()
+                              Exit Sub
+                          End If
+                          Dim pages = CType(GetType(PrintPreviewControl).GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(preview.PrintPreviewControl), Array)
+                          intPages = If(pages Is Nothing, 0, pages.Length)
+                          dlg.Close()
+                      End Sub)
         Return Tuple.Create(intPages, PrintJobs() - intJobs)
     End Function
 

@@ -65,18 +65,27 @@ Public Module UI
     ''' </summary>
     Public Function Answering(answer As DialogResult, a As Action) As List(Of String)
         Dim texts As New List(Of String)
+        RunTicking(a, Sub()
+                          For Each f As Form In Application.OpenForms
+                              If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                  Dim fld = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                  texts.Add(CStr(fld.GetValue(f)))
+                                  f.DialogResult = answer
+                                  Exit For
+                              End If
+                          Next
+                      End Sub)
+        Return texts
+    End Function
+
+    ''' <summary>
+    ''' Runs a step on the window thread, calling tick every 50 ms meanwhile, so that tick can
+    ''' answer the dialogs the step waits on.
+    ''' </summary>
+    Public Sub RunTicking(a As Action, tick As Action)
         Run(Sub()
                 Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
-                AddHandler tmr.Tick, Sub()
-                                         For Each f As Form In Application.OpenForms
-                                             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                                 Dim fld = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                                 texts.Add(CStr(fld.GetValue(f)))
-                                                 f.DialogResult = answer
-                                                 Exit For
-                                             End If
-                                         Next
-                                     End Sub
+                AddHandler tmr.Tick, Sub() tick()
                 tmr.Start()
                 Try
                     a()
@@ -85,8 +94,7 @@ Public Module UI
                     tmr.Dispose()
                 End Try
             End Sub)
-        Return texts
-    End Function
+    End Sub
 
     ''' <summary>Closes every document, saying No to any question about saving.</summary>
     Public Sub CloseDocuments()
