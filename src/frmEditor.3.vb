@@ -11,34 +11,9 @@ Partial Public Class frmEditor
     Private Function Unicode2SAMPA(Text As String) As String
         Dim textString As String = Text
         'Convert the characters - This seems to be the fastest way I've come up with
-        textString = Replace(textString, "˥˩", "<TB>")
         ' Each tone code has one letter per tone symbol, in the order the symbols appear, using
         ' the same letters as the single-symbol steps near the end. For example, "˧˥" becomes
         ' "<MT>".
-        textString = Replace(textString, "˩˥", "<BT>")
-        textString = Replace(textString, "˩˩", "<BB>")
-        textString = Replace(textString, "˩˨", "<BL>")
-        textString = Replace(textString, "˩˧", "<BM>")
-        textString = Replace(textString, "˩˦", "<BH>")
-        textString = Replace(textString, "˨˩", "<LB>")
-        textString = Replace(textString, "˨˨", "<LL>")
-        textString = Replace(textString, "˨˧", "<LM>")
-        textString = Replace(textString, "˨˦", "<LH>")
-        textString = Replace(textString, "˨˥", "<LT>")
-        textString = Replace(textString, "˧˩", "<MB>")
-        textString = Replace(textString, "˧˨", "<ML>")
-        textString = Replace(textString, "˧˧", "<MM>")
-        textString = Replace(textString, "˧˦", "<MH>")
-        textString = Replace(textString, "˧˥", "<MT>")
-        textString = Replace(textString, "˦˩", "<HB>")
-        textString = Replace(textString, "˦˨", "<HL>")
-        textString = Replace(textString, "˦˧", "<HM>")
-        textString = Replace(textString, "˦˦", "<HH>")
-        textString = Replace(textString, "˦˥", "<HT>")
-        textString = Replace(textString, "˥˨", "<TL>")
-        textString = Replace(textString, "˥˧", "<TM>")
-        textString = Replace(textString, "˥˦", "<TH>")
-        textString = Replace(textString, "˥˥", "<TT>")
         textString = Replace(textString, "˩˩˩", "<BBB>")
         textString = Replace(textString, "˩˩˨", "<BBL>")
         textString = Replace(textString, "˩˩˧", "<BBM>")
@@ -164,6 +139,33 @@ Partial Public Class frmEditor
         textString = Replace(textString, "˥˥˧", "<TTM>")
         textString = Replace(textString, "˥˥˦", "<TTH>")
         textString = Replace(textString, "˥˥˥", "<TTT>")
+        ' The two-symbol contours come after the three-symbol ones. Run first, they would take the
+        ' front pair of a three-symbol contour, so "˩˥˩" would not become "<BTB>".
+        textString = Replace(textString, "˥˩", "<TB>")
+        textString = Replace(textString, "˩˥", "<BT>")
+        textString = Replace(textString, "˩˩", "<BB>")
+        textString = Replace(textString, "˩˨", "<BL>")
+        textString = Replace(textString, "˩˧", "<BM>")
+        textString = Replace(textString, "˩˦", "<BH>")
+        textString = Replace(textString, "˨˩", "<LB>")
+        textString = Replace(textString, "˨˨", "<LL>")
+        textString = Replace(textString, "˨˧", "<LM>")
+        textString = Replace(textString, "˨˦", "<LH>")
+        textString = Replace(textString, "˨˥", "<LT>")
+        textString = Replace(textString, "˧˩", "<MB>")
+        textString = Replace(textString, "˧˨", "<ML>")
+        textString = Replace(textString, "˧˧", "<MM>")
+        textString = Replace(textString, "˧˦", "<MH>")
+        textString = Replace(textString, "˧˥", "<MT>")
+        textString = Replace(textString, "˦˩", "<HB>")
+        textString = Replace(textString, "˦˨", "<HL>")
+        textString = Replace(textString, "˦˧", "<HM>")
+        textString = Replace(textString, "˦˦", "<HH>")
+        textString = Replace(textString, "˦˥", "<HT>")
+        textString = Replace(textString, "˥˨", "<TL>")
+        textString = Replace(textString, "˥˧", "<TM>")
+        textString = Replace(textString, "˥˦", "<TH>")
+        textString = Replace(textString, "˥˥", "<TT>")
         ' The struck-through vowels must be converted before the bare ɪ and ʊ steps further down.
         ' Otherwise the base letter would already be "I" or "U" and the stroke mark would be left
         ' in the text, since no step removes it.

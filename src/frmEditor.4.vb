@@ -80,7 +80,7 @@ Partial Public Class frmEditor
         Unicode2Braille = Replace(Unicode2Braille, "ɮ", "⠇⠐⠮")
         Unicode2Braille = Replace(Unicode2Braille, "ɯ", "⠖⠥")
         Unicode2Braille = Replace(Unicode2Braille, "ɰ", "⠦⠍")
-        Unicode2Braille = Replace(Unicode2Braille, "ɱ", "⠖")
+        Unicode2Braille = Replace(Unicode2Braille, "ɱ", "⠖⠍")
         Unicode2Braille = Replace(Unicode2Braille, "ɲ", "⠿")
         Unicode2Braille = Replace(Unicode2Braille, "ɳ", "⠲⠝")
         Unicode2Braille = Replace(Unicode2Braille, "ɴ", "⠔⠝")
@@ -97,7 +97,7 @@ Partial Public Class frmEditor
         Unicode2Braille = Replace(Unicode2Braille, "ʂ", "⠲⠎")
         Unicode2Braille = Replace(Unicode2Braille, "ʃ", "⠱")
         Unicode2Braille = Replace(Unicode2Braille, "ʄ", "⠦⠔⠚")
-        Unicode2Braille = Replace(Unicode2Braille, "ʈ", "⠲❖")
+        Unicode2Braille = Replace(Unicode2Braille, "ʈ", "⠲⠞")
         Unicode2Braille = Replace(Unicode2Braille, "ʉ", "⠴⠥")
         Unicode2Braille = Replace(Unicode2Braille, "ʊ", "⠷")
         Unicode2Braille = Replace(Unicode2Braille, "ʋ", "⠦⠧")
@@ -115,7 +115,7 @@ Partial Public Class frmEditor
         Unicode2Braille = Replace(Unicode2Braille, "ʛ", "⠦⠔⠛")
         Unicode2Braille = Replace(Unicode2Braille, "ʜ", "⠔⠓")
         Unicode2Braille = Replace(Unicode2Braille, "ʝ", "⠦⠚")
-        Unicode2Braille = Replace(Unicode2Braille, "ʟ", "⠖⠇")
+        Unicode2Braille = Replace(Unicode2Braille, "ʟ", "⠔⠇")
         Unicode2Braille = Replace(Unicode2Braille, "ʡ", "⠦⠆")
         Unicode2Braille = Replace(Unicode2Braille, "ʢ", "⠔⠆")
         ' The result matches a tied pair: "d͡ʒ" becomes ⠙, ⠐ for the tie bar, then ⠮, which is the
@@ -193,7 +193,7 @@ Partial Public Class frmEditor
         Unicode2Braille = Replace(Unicode2Braille, "|", "⠸⠳")
         Unicode2Braille = Replace(Unicode2Braille, "ŋ", "⠫")
         Unicode2Braille = Replace(Unicode2Braille, "ˡ", "⠈⠇")
-        Unicode2Braille = Replace(Unicode2Braille, "˥", "⠸⠈ퟷ")
+        Unicode2Braille = Replace(Unicode2Braille, "˥", "⠸⠈⠉")
         ' Tone letters become a ⠸ prefix plus a level cell, so a contour such as "˦˨" becomes
         ' ⠸⠉⠸⠤, one prefix per tone letter.
         Unicode2Braille = Replace(Unicode2Braille, "˦", "⠸⠉")

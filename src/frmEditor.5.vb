@@ -28,7 +28,7 @@ Partial Public Class frmEditor
         ' "⠔⠛".
         result = Replace(result, "⠦⠔⠚", "ʄ") '   'voiced palatal implosive
         result = Replace(result, "⠦⠔⠛", "ʛ") '   'voiced uvular implosive
-        result = Replace(result, "⠸⠈ퟷ", "˥") '   'extra high pitch
+        result = Replace(result, "⠸⠈⠉", "˥") '   'extra high pitch
         ' This must come before both "⠠⠤" (retracted) and "⠸⠤" (low level pitch), since each of
         ' them overlaps part of this sequence.
         result = Replace(result, "⠸⠠⠤", "˩") '   'extra low pitch
@@ -65,6 +65,7 @@ Partial Public Class frmEditor
         result = Replace(result, "⠐⠾", "̯") '   'non-syllabicity
         result = Replace(result, "⠔⠃", "ʙ") '   'bilabial trill
         result = Replace(result, "⠔⠆", "ʢ") '   'voiced epiglottal fricative
+        result = Replace(result, "⠔⠇", "ʟ") '   'voiced velar lateral
         result = Replace(result, "⠔⠓", "ʜ") '   'voiceless epiglottal fricative
         result = Replace(result, "⠔⠗", "ʀ") '   'uvular trill
         result = Replace(result, "⠔⠚", "ɟ") '   'voiced palatal stop
@@ -76,8 +77,8 @@ Partial Public Class frmEditor
         result = Replace(result, "⠖⠁", "ɐ") '   'near-open central vowel
         result = Replace(result, "⠖⠆", "ʕ") '   'voiced phary3ngal fricative
         result = Replace(result, "⠖⠇", "ɫ") '   'velarized alveolar lateral
-        result = Replace(result, "⠖⠇", "ʟ") '   'voiced velar lateral
         result = Replace(result, "⠖⠉", "ç") '   'voiceless palatal fricative
+        result = Replace(result, "⠖⠍", "ɱ") '   'labiodental nasal
         result = Replace(result, "⠖⠑", "ɘ") '   'close-mid central vowel
         result = Replace(result, "⠖⠓", "ħ") '   'voiceless pharyngal fricative
         result = Replace(result, "⠖⠕", "ɤ") '   'close-mid back unrounded vowel
@@ -125,7 +126,7 @@ Partial Public Class frmEditor
         result = Replace(result, "⠯⠞", "ǃ") '   'alveolar (post-alveolar) click
         result = Replace(result, "⠯⠱", "ǂ") '   'palato-alveolar click
         result = Replace(result, "⠯⠹", "ǀ") '   'dental click
-        result = Replace(result, "⠲❖", "ʈ") '   'voiceless retroflex stop
+        result = Replace(result, "⠲⠞", "ʈ") '   'voiceless retroflex stop
         result = Replace(result, "⠲⠇", "ɭ") '   'voiced retroflex lateral
         result = Replace(result, "⠲⠎", "ʂ") '   'voiceless retroflex fricative
         result = Replace(result, "⠲⠓", "ɥ") '   'labial-palatal semivowel
@@ -153,7 +154,7 @@ Partial Public Class frmEditor
         'finally, convert single braille cells
         result = Replace(result, "⠁", "a")
         ' From here on a cell is converted no matter what follows it. Prefix cells such as ⠈, ⠔,
-        ' ⠦, ⠨, ⠠, ⠸, ⠯, ⠲ and ⠴ have no single-cell entry, so any left unpaired by the lines
+        ' ⠦, ⠨, ⠠, ⠸, ⠯, ⠲, ⠴ and ⠖ have no single-cell entry, so any left unpaired by the lines
         ' above stay as Braille in the result.
         result = Replace(result, "⠂", ",")
         result = Replace(result, "⠃", "b")
@@ -174,12 +175,11 @@ Partial Public Class frmEditor
         result = Replace(result, "⠒", "ː")
         result = Replace(result, "⠓", "h")
         result = Replace(result, "⠕", "o")
-        result = Replace(result, "⠖", "ɱ")
         result = Replace(result, "⠗", "r")
         result = Replace(result, "⠙", "d")
         result = Replace(result, "⠚", "j")
-        result = Replace(result, "⠛", "g")
         result = Replace(result, "⠛", "ɡ")
+        result = Replace(result, "⠛", "g")
         result = Replace(result, "⠜", "ɛ")
         result = Replace(result, "⠝", "n")
         result = Replace(result, "⠞", "t")

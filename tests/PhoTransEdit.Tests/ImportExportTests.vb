@@ -7,13 +7,16 @@ Public Class ImportExportTests
     End Function
 
     <Theory>
-    <InlineData(0, "ðə ˈfɑːðə ʄɪŋks", "")>
-    <InlineData(1, "ðə ˈfɑːðə θɪŋks", "")>
-    <InlineData(2, "ðə ˈfɑːðə θɪŋks", "")>
-    <InlineData(3, "ðə ˈfɑːðə θɪŋks", "")>
-    <InlineData(4, "ðə ˈfɑːðə θɪŋks", " ")>
-    Public Sub ExportThenImport_GivesTheTextBack(tab As Integer, ipa As String, vbTrail As String)
+    <InlineData(0, "ðə ˈfɑːðə ʄɪŋks", "", Nothing)>
+    <InlineData(0, "˩˥˩ ˥˩", "", "<BTB> <TB>")>
+    <InlineData(1, "ðə ˈfɑːðə θɪŋks", "", Nothing)>
+    <InlineData(2, "ðə ˈfɑːðə θɪŋks", "", Nothing)>
+    <InlineData(3, "ðə ˈfɑːðə θɪŋks", "", Nothing)>
+    <InlineData(3, "ʈɱ ʟɫ ˥", "", "⠲⠞⠖⠍ ⠔⠇⠖⠇ ⠸⠈⠉")>
+    <InlineData(4, "ðə ˈfɑːðə θɪŋks", " ", Nothing)>
+    Public Sub ExportThenImport_GivesTheTextBack(tab As Integer, ipa As String, vbTrail As String, code As String)
         ' vbTrail: the code export leaves a space after its last piece, which import keeps.
+        ' code: the exported text, where it is given.
         UI.CloseDocuments()
         UI.Run(Sub()
                    UI.Main.Document_New()
@@ -24,6 +27,7 @@ Public Class ImportExportTests
         Assert.Equal("Export transcription", UI.Run(Function() frmExport.Text))
         Assert.False(UI.Run(Function() frmExport.btnImportExport.Visible))
         Assert.NotEqual(ipa, strCode)
+        If code IsNot Nothing Then Assert.Equal(code, strCode)
         UI.Run(Sub() frmExport.Close())
 
         Dim frmImport = UI.OpenTool(Of frmImportExport)(UI.Main.ImportTranscriptionToolStripMenuItem)
