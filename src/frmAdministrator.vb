@@ -847,6 +847,7 @@ Public Class frmAdministrator
         End While
         Reader.Close()
         Command.Dispose()
+        Conexion.Close()
         Reader = Nothing
         Command = Nothing
 
@@ -866,7 +867,7 @@ Public Class frmAdministrator
 
     Private Sub WordList2Form()
 
-        Me.Cursor = Cursors.Default
+        Me.Cursor = Cursors.WaitCursor
 
         ' Each search opens a new connection. An empty search box is sent as an empty string.
         Dim lstWords As List(Of PTEWord) = WordList_GetFromText(txbWordSearch.Text)
@@ -1037,7 +1038,9 @@ Public Class frmAdministrator
 
     Private Sub lbxWords_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbxWords.SelectedIndexChanged
 
-        ' SelectedValue is the Id member chosen in WordList2Form.
+        ' SelectedValue is the Id member chosen in WordList2Form. A search that found no words
+        ' leaves nothing selected, and the loaded word stays.
+        If lbxWords.SelectedIndex < 0 Then Exit Sub
         txbWordId.Text = lbxWords.SelectedValue
 
         PTEWord2Form()
@@ -1059,7 +1062,7 @@ Public Class frmAdministrator
             Dim oWord As PTEWord = Form2PTEWord()
             Word_Update(oWord)
         Else
-            MsgBox("Word and/or transcriptions not provided", MsgBoxStyle.YesNoCancel)
+            MsgBox("Word and/or transcriptions not provided", MsgBoxStyle.Exclamation)
         End If
 
     End Sub
@@ -1079,7 +1082,7 @@ Public Class frmAdministrator
             End With
             txbWordId.Text = Word_Insert(oWord)
         Else
-            MsgBox("Word and/or transcriptions not provided", MsgBoxStyle.YesNoCancel)
+            MsgBox("Word and/or transcriptions not provided", MsgBoxStyle.Exclamation)
         End If
 
     End Sub
@@ -1089,7 +1092,7 @@ Public Class frmAdministrator
         If Not txbWordId.Text = "" Then
             Word_Delete(txbWordId.Text)
         Else
-            MsgBox("Word id not provided", MsgBoxStyle.YesNoCancel)
+            MsgBox("Word id not provided", MsgBoxStyle.Exclamation)
         End If
 
     End Sub
@@ -1240,7 +1243,7 @@ Public Class frmAdministrator
             Dim oCollocation As PTECollocation = Form2PTECollocation()
             Collocation_Update(oCollocation)
         Else
-            MsgBox("WordId, Previous or after words and/or transcriptions not provided", MsgBoxStyle.YesNoCancel)
+            MsgBox("WordId, Previous or after words and/or transcriptions not provided", MsgBoxStyle.Exclamation)
         End If
 
     End Sub
@@ -1253,7 +1256,7 @@ Public Class frmAdministrator
             Collocation_Insert(oCollocation)
             CollocationList2Form()
         Else
-            MsgBox("WordId, Previous or after words and/or transcriptions not provided", MsgBoxStyle.YesNoCancel)
+            MsgBox("WordId, Previous or after words and/or transcriptions not provided", MsgBoxStyle.Exclamation)
         End If
 
     End Sub
@@ -1266,7 +1269,7 @@ Public Class frmAdministrator
             ' selected.
             CollocationList2Form()
         Else
-            MsgBox("Collocation Id not provided", MsgBoxStyle.YesNoCancel)
+            MsgBox("Collocation Id not provided", MsgBoxStyle.Exclamation)
         End If
 
     End Sub
@@ -1335,9 +1338,10 @@ Public Class frmAdministrator
     End Sub
 
     Private Sub chkHomograph_CheckedChanged(sender As Object, e As EventArgs) Handles chkHomograph.CheckedChanged
-        ' The list is refetched for the new filter, but m_lngWords2CheckIndex is not changed here.
-        ' Next and Previous therefore continue from the old position in the new list.
+        ' The list is refetched for the new filter and Next and Previous start again from its first
+        ' word.
         m_lstWords2Check = Ranking_GetWordsToCheck(chkHomograph.Checked)
+        m_lngWords2CheckIndex = 0
 
         ' The new list must hold at least one word for this index to exist.
         txbWordSearch.Text = m_lstWords2Check(0)
