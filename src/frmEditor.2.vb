@@ -907,7 +907,7 @@ Partial Public Class frmEditor
         Me.MinimumSize = New System.Drawing.Size(800, 539)
         Me.Name = "frmEditor"
         Me.Text = "frmEditor"
-        Me.TransparencyKey = System.Drawing.Color.White
+        Me.TransparencyKey = System.Drawing.Color.Empty
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.StatusStrip.ResumeLayout(False)
         Me.StatusStrip.PerformLayout()

@@ -11,6 +11,10 @@ Public Class frmImportExport
     Public Shared Function SelectObject(ByVal hDc As IntPtr, ByVal hObject As IntPtr) As IntPtr
     End Function
 
+    <DllImport("gdi32.dll")> _
+    Public Shared Function DeleteObject(ByVal hObject As IntPtr) As Boolean
+    End Function
+
     ''' <summary>
     ''' An inclusive range of UTF-16 code units, so only characters below &amp;H10000 can be
     ''' represented.
@@ -47,8 +51,10 @@ Public Class frmImportExport
             }
             result.Add(frTemp)
         Next
-        ' The previous object is selected back before the DC is released and the buffer freed.
+        ' The previous object is selected back before the font handle is deleted, the DC released
+        ' and the buffer freed.
         SelectObject(hDc, hPrev)
+        DeleteObject(hFont)
         Marshal.FreeHGlobal(bites)
         gTemp.ReleaseHdc(hDc)
         gTemp.Dispose()
@@ -70,7 +76,8 @@ Public Class frmImportExport
 
     Private Sub frmImportExport_Activated(sender As Object, e As System.EventArgs) Handles MyBase.Activated
         ' Runs on every activation, so text placed in the Tags while the form was hidden shows up
-        ' with the current wrapper state.
+        ' with the current wrapper state. Text the user has typed or pasted in an HTML box stays.
+        If tbxHTMLDecimal.Modified Or tbxHTMLhexadecimal.Modified Then Exit Sub
         UpdateHTML()
     End Sub
 

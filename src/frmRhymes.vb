@@ -80,6 +80,8 @@ Public Class frmRhymes
                     l_returnRecord = Nothing
                     Exit While
                 End While
+                ' A word that is not in the table reads no row, so its reader is closed here.
+                If Not l_returnRecord Is Nothing Then l_returnRecord.Close()
             End If
 
             ' An empty transcription is treated the same as a word missing from the table.

@@ -1,6 +1,6 @@
 /*
- * Stand-in for gdi32.dll on Mono: the two calls frmImportExport makes, SelectObject and
- * GetFontUnicodeRanges, which libgdiplus (Mono's gdi32) lacks. PhoTransEdit.exe.config maps them
+ * Stand-in for gdi32.dll on Mono: the three calls frmImportExport makes, SelectObject,
+ * GetFontUnicodeRanges and DeleteObject, which libgdiplus (Mono's gdi32) lacks. PhoTransEdit.exe.config maps them
  * here. A device context is what Graphics.GetHdc() gives on Mono (libgdiplus's GpGraphics), a font
  * is what Font.ToHfont() gives (libgdiplus's GpFont); fontconfig gives the characters of the
  * regular face of that font's family.
@@ -38,6 +38,16 @@ void *SelectObject(void *hdc, void *obj)
     for (i = 0; obj && i < MAX_DC; i++)
         if (!s_dc[i].font) { s_dc[i].hdc = hdc; s_dc[i].font = obj; break; }
     return NULL;
+}
+
+/* Fails (0) while the font is selected into a device context. Else succeeds: on Mono the font
+   belongs to its Font object, which frees it, so there is nothing more to delete. */
+int DeleteObject(void *obj)
+{
+    int i;
+    for (i = 0; i < MAX_DC; i++)
+        if (s_dc[i].font == obj) return 0;
+    return 1;
 }
 
 /* Fills a GLYPHSET (cbThis, flAccel, cGlyphsSupported, cRanges, then WCRANGEs of first character
