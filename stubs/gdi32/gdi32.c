@@ -1,9 +1,9 @@
 /*
  * Stand-in for gdi32.dll on Mono: the three calls frmImportExport makes, SelectObject,
- * GetFontUnicodeRanges and DeleteObject, which libgdiplus (Mono's gdi32) lacks. PhoTransEdit.exe.config maps them
- * here. A device context is what Graphics.GetHdc() gives on Mono (libgdiplus's GpGraphics), a font
- * is what Font.ToHfont() gives (libgdiplus's GpFont); fontconfig gives the characters of the
- * regular face of that font's family.
+ * GetFontUnicodeRanges and DeleteObject, which libgdiplus (Mono's gdi32) lacks.
+ * PhoTransEdit.exe.config maps them here. A device context is what Graphics.GetHdc() gives on
+ * Mono (libgdiplus's GpGraphics), a font is what Font.ToHfont() gives (libgdiplus's GpFont);
+ * fontconfig gives the characters of the regular face of that font's family.
  */
 #include <stdint.h>
 #include <stddef.h>
