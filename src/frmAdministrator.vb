@@ -709,14 +709,14 @@ Public Class frmAdministrator
                 .CommandText = "sp_Collocation_GetFromId"
 
                 'Parameter(s)
-                Dim parIntEventId As New SqlParameter
-                With parIntEventId
+                Dim parIntCollocationId As New SqlParameter
+                With parIntCollocationId
                     .ParameterName = "@CollocationId"
                     .SqlDbType = SqlDbType.Int
                     .Direction = ParameterDirection.Input
                     .Value = Id
                 End With
-                .Parameters.Add(parIntEventId)
+                .Parameters.Add(parIntCollocationId)
 
                 .Connection = Conexion
                 Dim Reader As SqlDataReader = .ExecuteReader

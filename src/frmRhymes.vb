@@ -6,7 +6,7 @@ Public Class frmRhymes
         Me.Close()
     End Sub
 
-    Private Sub frmText2Phonetics_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmRhymes_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Desconecta de la base de datos
         m_objConexion.Close()
         m_objConexion.Dispose()
@@ -41,13 +41,13 @@ Public Class frmRhymes
         Dim l_returnRecord As OleDb.OleDbDataReader
 
         Dim strLanguage As String
-        Dim strTransGA As String
-        Dim strTransGB As String
+        Dim strRowWord As String
+        Dim strRowPhonetics As String
         Dim l_strRimaCompleta As String
         Dim arrWords() As String
         Dim strSinglePhoneme As String
         Dim blnIsVoiced As Boolean
-        Dim d_blnIsVoiced As Boolean
+        Dim blnRowIsVoiced As Boolean
         Dim lstParameters As New List(Of String)
 
         Me.Cursor = Cursors.WaitCursor
@@ -186,29 +186,29 @@ Public Class frmRhymes
                 ' reader was already set to Nothing.
                 While l_returnRecord IsNot Nothing AndAlso l_returnRecord.Read()
 
-                    strTransGA = l_returnRecord.Item("word")
-                    strTransGB = l_returnRecord.Item(strLanguage).Replace(".", "")
+                    strRowWord = l_returnRecord.Item("word")
+                    strRowPhonetics = l_returnRecord.Item(strLanguage).Replace(".", "")
 
                     ' Leaves out the searched word itself, compared case-insensitively.
-                    If LCase(strTransGA) <> LCase(m_strWord) Then
+                    If LCase(strRowWord) <> LCase(m_strWord) Then
                         If rdbAssonance.Checked = True Then
-                            l_strRimaCompleta = Sound_GetLastVocalSound(strTransGB, d_blnIsVoiced)
+                            l_strRimaCompleta = Sound_GetLastVocalSound(strRowPhonetics, blnRowIsVoiced)
                             ' The LIKE pattern is only a coarse filter; each row is checked again
                             ' with the same function and the same voicing flag.
-                            If l_strRimaCompleta = l_searchPhonetics And blnIsVoiced = d_blnIsVoiced Then
+                            If l_strRimaCompleta = l_searchPhonetics And blnIsVoiced = blnRowIsVoiced Then
                                 ' Requires at least two characters after the last syllabic mark.
                                 ' For example, "ˈbʌtn̩" has length 6 with the mark at 6, gives 0
                                 ' and is dropped; with no mark, InStrRev returns 0 and any
                                 ' transcription longer than one character passes.
-                                If Microsoft.VisualBasic.Len(strTransGB) - InStrRev(strTransGB, "̩") > 1 Then
+                                If Microsoft.VisualBasic.Len(strRowPhonetics) - InStrRev(strRowPhonetics, "̩") > 1 Then
                                     'Excepts (m̩, n̩...)
-                                    objLista_item = lsvRhymeWords.Items.Add(strTransGA)
-                                    objLista_item.SubItems.Add("/" & strTransGB & "/")
+                                    objLista_item = lsvRhymeWords.Items.Add(strRowWord)
+                                    objLista_item.SubItems.Add("/" & strRowPhonetics & "/")
                                 End If
                             End If
                         Else
-                            objLista_item = lsvRhymeWords.Items.Add(strTransGA)
-                            objLista_item.SubItems.Add("/" & strTransGB & "/")
+                            objLista_item = lsvRhymeWords.Items.Add(strRowWord)
+                            objLista_item.SubItems.Add("/" & strRowPhonetics & "/")
                         End If
                     End If
                 End While

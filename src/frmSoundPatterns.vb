@@ -25,7 +25,7 @@ Public Class frmSoundPatterns
         Me.Close()
     End Sub
 
-    Private Sub frmText2Phonetics_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmSoundPatterns_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         'Closes the database
         '-------------------
@@ -173,7 +173,7 @@ Public Class frmSoundPatterns
 
     End Sub
 
-    Private Sub frmRhymes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSoundPatterns_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Sets the default pronunciation
         '--------------------------------------------
@@ -259,7 +259,7 @@ Public Class frmSoundPatterns
 
             ' One line per word: word, tab, transcription, CRLF. An empty list pastes an empty
             ' string.
-            clipboardText += objItem.SubItems(0).Text & Chr(9) & objItem.SubItems(1).Text & vbCrLf
+            clipboardText += objItem.SubItems(0).Text & vbTab & objItem.SubItems(1).Text & vbCrLf
         Next
 
         If Not modCommon.g_frmMainForm.ActiveMdiChild Is Nothing Then
@@ -275,7 +275,7 @@ Public Class frmSoundPatterns
 
     End Sub
 
-    Private Sub txtRhymeWord_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSoundPattern.KeyDown
+    Private Sub txtSoundPattern_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSoundPattern.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             btnTranscribe_Click(sender, e)
