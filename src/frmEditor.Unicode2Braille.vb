@@ -1,9 +1,5 @@
-Imports Microsoft.Win32
-
 Partial Public Class frmEditor
     Inherits System.Windows.Forms.Form
-
-    Private f As Integer
 
     ''' <summary>
     ''' Converts IPA transcription text to braille cells by running one Replace per symbol over the

@@ -37,17 +37,17 @@ Public Class frmImportExport
         ' The first call with a null buffer only returns the byte size needed for the GLYPHSET, so
         ' it can be allocated before the second call fills it.
         Dim needed As UInt32 = GetFontUnicodeRanges(hDc, IntPtr.Zero)
-        Dim bites As IntPtr = Marshal.AllocHGlobal(CType(needed, Integer))
-        GetFontUnicodeRanges(hDc, bites)
+        Dim glyphSet As IntPtr = Marshal.AllocHGlobal(CType(needed, Integer))
+        GetFontUnicodeRanges(hDc, glyphSet)
         Dim result As New List(Of FontRange)()
-        uRangeNum = Marshal.ReadInt32(bites, 12)
+        uRangeNum = Marshal.ReadInt32(glyphSet, 12)
         For b As Integer = 0 To uRangeNum - 1
             ' Each entry holds the first code unit at offset 16 + b*4 and the glyph count at
             ' offset 18 + b*4. High is start plus count minus one, so a range starting at &H20
             ' with 95 glyphs ends at &H7E, inclusive.
             Dim frTemp As New FontRange() With { _
-             .Low = Unsign(Marshal.ReadInt16(bites, 16 + b * 4)), _
-             .High = CUShort(frTemp.Low + Unsign(Marshal.ReadInt16(bites, 18 + b * 4) - 1)) _
+             .Low = Unsign(Marshal.ReadInt16(glyphSet, 16 + b * 4)), _
+             .High = CUShort(frTemp.Low + Unsign(Marshal.ReadInt16(glyphSet, 18 + b * 4) - 1)) _
             }
             result.Add(frTemp)
         Next
@@ -55,7 +55,7 @@ Public Class frmImportExport
         ' and the buffer freed.
         SelectObject(hDc, hPrev)
         DeleteObject(hFont)
-        Marshal.FreeHGlobal(bites)
+        Marshal.FreeHGlobal(glyphSet)
         gTemp.ReleaseHdc(hDc)
         gTemp.Dispose()
 
@@ -71,7 +71,7 @@ Public Class frmImportExport
         If Input > -1 Then Return CUShort(Input)
         ' Reinterprets the bits of a negative Int16 as unsigned. Not Input equals -Input - 1, so
         ' -1 becomes 65535 and -32768 becomes 32768.
-        Return 65535US - Not Input
+        Return UShort.MaxValue - Not Input
     End Function
 
     Private Sub frmImportExport_Activated(sender As Object, e As System.EventArgs) Handles MyBase.Activated
@@ -166,17 +166,17 @@ Public Class frmImportExport
 
     Private Sub Fonts_FillComboBox()
         Dim family As System.Drawing.FontFamily
-        Dim h As Font
+        Dim fntFamily As Font
 
         For Each family In System.Drawing.FontFamily.Families
-            h = Nothing
+            fntFamily = Nothing
             ' Bail if font is unstylable, always accept if style is available
             If family.IsStyleAvailable(FontStyle.Regular) Then
-                h = New Font(family.Name, 12)
+                fntFamily = New Font(family.Name, 12)
             End If
             ' Only add font to list if it can be instantiated.
-            If h IsNot Nothing Then
-                cmbFont.Items.Add(h.Name)
+            If fntFamily IsNot Nothing Then
+                cmbFont.Items.Add(fntFamily.Name)
             End If
         Next
 
@@ -186,32 +186,32 @@ Public Class frmImportExport
 
     Private Sub BrailleFonts_FillComboBox()
         Dim family As System.Drawing.FontFamily
-        Dim h As Font
+        Dim fntFamily As Font
 
         For Each family In System.Drawing.FontFamily.Families
-            h = Nothing
+            fntFamily = Nothing
             ' Bail if font is unstylable, always accept if style is available
             If family.IsStyleAvailable(FontStyle.Regular) Then
                 ' Tries styles in this order so families without a regular face can still be
                 ' tested.
-                h = New Font(family.Name, 12)
+                fntFamily = New Font(family.Name, 12)
             ElseIf family.IsStyleAvailable(FontStyle.Bold) Then
-                h = New Font(family.Name, 12, FontStyle.Bold)
+                fntFamily = New Font(family.Name, 12, FontStyle.Bold)
             ElseIf family.IsStyleAvailable(FontStyle.Italic) Then
-                h = New Font(family.Name, 12, FontStyle.Italic)
+                fntFamily = New Font(family.Name, 12, FontStyle.Italic)
             ElseIf family.IsStyleAvailable(FontStyle.Strikeout) Then
-                h = New Font(family.Name, 12, FontStyle.Strikeout)
+                fntFamily = New Font(family.Name, 12, FontStyle.Strikeout)
             ElseIf family.IsStyleAvailable(FontStyle.Underline) Then
-                h = New Font(family.Name, 12, FontStyle.Underline)
+                fntFamily = New Font(family.Name, 12, FontStyle.Underline)
             End If
             ' Only add font to list if it can be instantiated.
-            If h IsNot Nothing Then
+            If fntFamily IsNot Nothing Then
                 ' A font is listed only if it covers all three Braille-pattern characters. And
                 ' evaluates every check, so each family is queried three times.
-                If CheckIfCharInFont("⠱"c, h) And _
-                    CheckIfCharInFont("⠮"c, h) And _
-                    CheckIfCharInFont("⠒"c, h) Then
-                    cmbBrailleFont.Items.Add(h.Name)
+                If CheckIfCharInFont("⠱"c, fntFamily) And _
+                    CheckIfCharInFont("⠮"c, fntFamily) And _
+                    CheckIfCharInFont("⠒"c, fntFamily) Then
+                    cmbBrailleFont.Items.Add(fntFamily.Name)
                 End If
             End If
         Next
@@ -356,31 +356,31 @@ Public Class frmImportExport
 
 
     Private Sub btnImportExport_Click(sender As System.Object, e As System.EventArgs) Handles btnImportExport.Click
-        Dim srx As String = ""
+        Dim strUnicode As String = ""
 
-        ' With an empty box, srx stays empty but a new document is still opened.
+        ' With an empty box, strUnicode stays empty but a new document is still opened.
         Select Case TabControl1.SelectedIndex
             Case 0
-                If tbxXSAMPA.Text.Length > 0 Then srx = frmEditor.SAMPA2Unicode(tbxXSAMPA.Text)
+                If tbxXSAMPA.Text.Length > 0 Then strUnicode = frmEditor.SAMPA2Unicode(tbxXSAMPA.Text)
             Case 1
-                If tbxHTMLDecimal.Text.Length > 0 Then srx = frmEditor.HTMLDecimal2Unicode(tbxHTMLDecimal.Text)
+                If tbxHTMLDecimal.Text.Length > 0 Then strUnicode = frmEditor.HTMLDecimal2Unicode(tbxHTMLDecimal.Text)
             Case 2
-                If tbxHTMLhexadecimal.Text.Length > 0 Then srx = frmEditor.HTMLHexadecimal2Unicode(tbxHTMLhexadecimal.Text)
+                If tbxHTMLhexadecimal.Text.Length > 0 Then strUnicode = frmEditor.HTMLHexadecimal2Unicode(tbxHTMLhexadecimal.Text)
             Case 3
-                If tbxBraille.Text.Length > 0 Then srx = frmEditor.Braille2Unicode(tbxBraille.Text)
+                If tbxBraille.Text.Length > 0 Then strUnicode = frmEditor.Braille2Unicode(tbxBraille.Text)
             Case 4
-                If tbxVB.Text.Length > 0 Then srx = frmEditor.VB2Unicode(tbxVB.Text)
+                If tbxVB.Text.Length > 0 Then strUnicode = frmEditor.VB2Unicode(tbxVB.Text)
         End Select
 
         g_frmMainForm.Document_New()
-        Dim x As frmDocument
+        Dim frmDoc As frmDocument
 
         If Not g_frmMainForm.ActiveMdiChild Is Nothing Then
-            x = g_frmMainForm.ActiveMdiChild
+            frmDoc = g_frmMainForm.ActiveMdiChild
             ' The converted text goes through the clipboard, replacing whatever the user had
             ' there, and is pasted into the document that became active after Document_New.
-            Clipboard.SetData("UnicodeText", srx)
-            x.txtText.Paste()
+            Clipboard.SetData("UnicodeText", strUnicode)
+            frmDoc.txtText.Paste()
         End If
 
         Me.Close()
